@@ -1,4 +1,8 @@
 Imports System.IO
+Imports Xunit
+
+'The data folder is one registry value and the forms share one display, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 'A data folder made as tpCentral makes it: each call extracts one pay period of a company from the rows given.
 Public Class TestData
