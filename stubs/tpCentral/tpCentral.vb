@@ -12,7 +12,9 @@ Imports Mono.Data.Sqlite
 Public Module tpCentral
     Public Sub Main(ByVal args() As String)
         Dim dataFolder As String = Path.GetFullPath(args(0))
-        Registry.SetValue("HKEY_CURRENT_USER\Software\tpCentral", "DataPath", dataFolder)
+        Using tpCentralKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\tpCentral")
+            tpCentralKey.SetValue("DataPath", dataFolder)
+        End Using
         Using mainDatabase As SqliteConnection = OpenDatabase(dataFolder)
             If args.Length < 4 Then Return
             Using addCompany As New SqliteCommand("INSERT INTO tblCompany (NameCompany) SELECT @name " &
