@@ -34,18 +34,12 @@ Public Class WindowTests
         Using form As New Exp_Peachtree
             form.Show()
             Dim openedAt As String = Nothing
-            Using timer As New Timer With {.Interval = 50}
-                AddHandler timer.Tick,
-                    Sub()
-                        For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
-                            openedAt = form.FolderBrowser.SelectedPath
-                            form.FolderBrowser.SelectedPath = data.Root
-                            dialog.Controls.OfType(Of Button).Single(Function(button) button.Text = "OK").PerformClick()
-                        Next
-                    End Sub
-                timer.Start()
-                form.BtnBrowse.PerformClick()
-            End Using
+            Messages.Answer(AddressOf form.BtnBrowse.PerformClick,
+                            Sub(dialog)
+                                openedAt = form.FolderBrowser.SelectedPath
+                                form.FolderBrowser.SelectedPath = data.Root
+                                dialog.Controls.OfType(Of Button).Single(Function(button) button.Text = "OK").PerformClick()
+                            End Sub)
 
             Assert.Equal(Path.Combine(data.Root, "Export"), openedAt)
             Assert.Equal(data.Root, form.TxtFileLocation.Text)
