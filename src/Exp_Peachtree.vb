@@ -34,6 +34,9 @@ Public Class Exp_Peachtree
         tpPayPeriodFileName = Path.Combine(tpPayPeriodFileName, cboxPayPeriods.Text)
         If tpGetPeriodDates(tpPayPeriodFileName, tpBeginPP, tpEndPP) Then
             NavigateRecords()
+        Else
+            MsgBox("Error reading the pay period." & ControlChars.CrLf & ControlChars.CrLf &
+                   "Check the company and pay period and try again.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -106,210 +109,213 @@ Public Class Exp_Peachtree
             ' CreateText replaces any existing file of the same name without asking.
             swFile = File.CreateText(FullPath)
 
-            '//Write the header Values as the first line of the export file
-            Dim index As Object = 0
-            tpHeader = "Employee/Vendor,User ID,Ticket Number,Ticket Date,Used in Sales/Invoicing,Activity Item,Customer/Job/Admin,Complete for Id,Pay Level,Used In Payroll,Manual Timed Option,Duration,Billing Type,Billing Rate,Billing Status,Billing Amount"
-            swFile.WriteLine(tpHeader)
+            Try
+                '//Write the header Values as the first line of the export file
+                Dim index As Object = 0
+                tpHeader = "Employee/Vendor,User ID,Ticket Number,Ticket Date,Used in Sales/Invoicing,Activity Item,Customer/Job/Admin,Complete for Id,Pay Level,Used In Payroll,Manual Timed Option,Duration,Billing Type,Billing Rate,Billing Status,Billing Amount"
+                swFile.WriteLine(tpHeader)
 
-            For index = 0 To dtTransactions.Rows.Count - 1
-                ' TimeAmount holds minutes, so dividing by 60 gives decimal hours, and only its
-                ' sign is used further down. For example, 135 minutes gives 2.25.
-                Dim tpHours As Double = dtTransactions.Rows(CInt(index)).Item("TimeAmount") / 60 'returns the hours elapsed.
-                ' Integer division drops the remainder, so 135 minutes gives 2 whole hours.
-                Dim tpWholeHours As Integer = dtTransactions.Rows(CInt(index)).Item("TimeAmount") \ 60 'Returns the number of hours elapsed less the remainder.
-                Dim tpMinutes As Integer
-                Dim tpTimeField As String
-                tpMinutes = dtTransactions.Rows(CInt(index)).Item("TimeAmount") - (tpWholeHours * 60)
-                ' The Duration field is H:MM with the minutes padded to two digits. For example,
-                ' 135 gives "2:15" and 5 gives "0:05".
-                strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                For index = 0 To dtTransactions.Rows.Count - 1
+                    ' TimeAmount holds minutes, so dividing by 60 gives decimal hours, and only its
+                    ' sign is used further down. For example, 135 minutes gives 2.25.
+                    Dim tpHours As Double = dtTransactions.Rows(CInt(index)).Item("TimeAmount") / 60 'returns the hours elapsed.
+                    ' Integer division drops the remainder, so 135 minutes gives 2 whole hours.
+                    Dim tpWholeHours As Integer = dtTransactions.Rows(CInt(index)).Item("TimeAmount") \ 60 'Returns the number of hours elapsed less the remainder.
+                    Dim tpMinutes As Integer
+                    Dim tpTimeField As String
+                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("TimeAmount") - (tpWholeHours * 60)
+                    ' The Duration field is H:MM with the minutes padded to two digits. For example,
+                    ' 135 gives "2:15" and 5 gives "0:05".
+                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
 
-                If IsDBNull(dtTransactions.Rows(CInt(index)).Item("AltID")) Then
-                    tpAlternateID = ""
-                Else
-                    tpAlternateID = dtTransactions.Rows(CInt(index)).Item("AltID")
-                End If
-
-                ' A missing alternate ID stops the whole export at that employee. Lines already
-                ' written stay in the closed file, and the success message is not shown.
-                If tpAlternateID.Trim = "" Then
-                    Dim resMsg As Integer
-                    resMsg = MsgBox("Employee: " & vbCrLf & vbCrLf &
-                                    dtTransactions.Rows(CInt(index)).Item("NameDisplay") & vbCrLf & vbCrLf &
-                                    "Does not have an Alternative ID set in the employees profile.", MsgBoxStyle.Exclamation)
-                    swFile.Close()
-                    Exit Sub
-                Else
-                    ' These flags are reset and rebuilt from the controls for every row, so all
-                    ' lines in one file carry the same settings.
-                    usedInSales = "False"
-                    usedInPayroll = "False"
-                    completedFor = "Employee"
-                    tpTimeField = "2"
-
-                    If chkUsedInSales.Checked Then usedInSales = "True"
-                    If chkUsedInPayroll.Checked Then usedInPayroll = "True"
-                    If txtCompletedForID.Text.Trim <> "" Then completedFor = txtCompletedForID.Text.Trim
-                    ' The Job ID codes 1, 2 and 3 match the JobID values stored in the definitions
-                    ' file. Job (2) applies when neither other button is checked.
-                    If rbCustomer.Checked Then tpTimeField = "1"
-                    If rbAdministrative.Checked Then tpTimeField = "3"
-                    ' Rows with a positive TimeAmount become one line whose pay level comes from
-                    ' TransType. All other rows are split into separate lines for RegularTime,
-                    ' OT1, OT2 and OT3, and each bucket above zero gets its own line.
-                    If tpHours > 0 Then
-                        With dtTransactions.Rows(CInt(index))
-                            CurrentDate = .Item("CalcAsTransDate")
-                            ' Dates are written with no leading zeros on the month or day.
-                            CurrentDate = Format(CurrentDate, "M/d/yyyy")
-                            tpAlternateID = .Item("AltID")
-                            tpDataline = ""
-                            PayLevel = dtTransactions.Rows(CInt(index)).Item("TransType")
-                            ' A TransType not listed here leaves tpDataline empty, so that row
-                            ' writes no line and uses no ticket number.
-                            Select Case PayLevel
-                                Case 8, 9 ' vacation
-                                    tpDataline = TxtVac.Text
-                                Case 12, 13 ' holiday
-                                    tpDataline = TxtHoliday.Text
-                                Case 10, 11 ' sick 
-                                    tpDataline = TxtSick.Text
-                                Case 28 'Personal Time Off
-                                    tpDataline = txtPTO.Text
-                                Case 29 'Jury Duty
-                                    tpDataline = txtJury.Text
-                                Case 30 'Bereavement
-                                    tpDataline = txtBereavement.Text
-                                Case 70 'Salary
-                                    tpDataline = txtSalary.Text
-                                Case 22 'Regular
-                                    tpDataline = TxtRegular.Text
-                                Case 14, 15 ' comp time
-                                    tpDataline = txtCompTime.Text
-                            End Select
-                            ' A blank pay level box suppresses the line, so a pay kind can be left
-                            ' out of the export by clearing its box.
-                            If tpDataline.Trim <> "" Then
-                                ' An alternate ID containing a comma is wrapped in double quotes
-                                ' so it stays one CSV field. Only a comma triggers the quoting.
-                                If tpAlternateID.Contains(",") Then
-                                    ' The sixteen fields must stay in the same order as the header
-                                    ' written above, or the importing package will read values
-                                    ' into the wrong columns.
-                                    Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
-                                Else
-                                    Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
-                                End If
-
-                                ' Each written line takes the next ticket number. The box keeps
-                                ' the value after the export and is saved to the definitions file,
-                                ' so the next run continues from there. NumericUpDown throws if
-                                ' the value would pass its Maximum of 99000.
-                                nudTicket.Value += 1
-                                swFile.WriteLine(Line)
-                            End If
-                        End With
+                    If IsDBNull(dtTransactions.Rows(CInt(index)).Item("AltID")) Then
+                        tpAlternateID = ""
                     Else
                         tpAlternateID = dtTransactions.Rows(CInt(index)).Item("AltID")
+                    End If
 
-                        ' The same minutes-to-H:MM conversion as above is repeated for each
-                        ' bucket. Each bucket uses its own pay level box.
-                        If dtTransactions.Rows(CInt(index)).Item("RegularTime") > 0 Then
+                    ' A missing alternate ID stops the whole export at that employee. Lines already
+                    ' written stay in the closed file, and the success message is not shown.
+                    If tpAlternateID.Trim = "" Then
+                        Dim resMsg As Integer
+                        resMsg = MsgBox("Employee: " & vbCrLf & vbCrLf &
+                                        dtTransactions.Rows(CInt(index)).Item("NameDisplay") & vbCrLf & vbCrLf &
+                                        "Does not have an Alternative ID set in the employees profile.", MsgBoxStyle.Exclamation)
+                        swFile.Close()
+                        Exit Sub
+                    Else
+                        ' These flags are reset and rebuilt from the controls for every row, so all
+                        ' lines in one file carry the same settings.
+                        usedInSales = "False"
+                        usedInPayroll = "False"
+                        completedFor = "Employee"
+                        tpTimeField = "2"
+
+                        If chkUsedInSales.Checked Then usedInSales = "True"
+                        If chkUsedInPayroll.Checked Then usedInPayroll = "True"
+                        If txtCompletedForID.Text.Trim <> "" Then completedFor = txtCompletedForID.Text.Trim
+                        ' The Job ID codes 1, 2 and 3 match the JobID values stored in the definitions
+                        ' file. Job (2) applies when neither other button is checked.
+                        If rbCustomer.Checked Then tpTimeField = "1"
+                        If rbAdministrative.Checked Then tpTimeField = "3"
+                        ' Rows with a positive TimeAmount become one line whose pay level comes from
+                        ' TransType. All other rows are split into separate lines for RegularTime,
+                        ' OT1, OT2 and OT3, and each bucket above zero gets its own line.
+                        If tpHours > 0 Then
                             With dtTransactions.Rows(CInt(index))
                                 CurrentDate = .Item("CalcAsTransDate")
+                                ' Dates are written with no leading zeros on the month or day.
                                 CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                 tpAlternateID = .Item("AltID")
-
-                                tpWholeHours = dtTransactions.Rows(CInt(index)).Item("RegularTime") \ 60
-                                tpMinutes = dtTransactions.Rows(CInt(index)).Item("RegularTime") - (tpWholeHours * 60)
-                                strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
-                                tpDataline = TxtRegular.Text
-
+                                tpDataline = ""
+                                PayLevel = dtTransactions.Rows(CInt(index)).Item("TransType")
+                                ' A TransType not listed here leaves tpDataline empty, so that row
+                                ' writes no line and uses no ticket number.
+                                Select Case PayLevel
+                                    Case 8, 9 ' vacation
+                                        tpDataline = TxtVac.Text
+                                    Case 12, 13 ' holiday
+                                        tpDataline = TxtHoliday.Text
+                                    Case 10, 11 ' sick 
+                                        tpDataline = TxtSick.Text
+                                    Case 28 'Personal Time Off
+                                        tpDataline = txtPTO.Text
+                                    Case 29 'Jury Duty
+                                        tpDataline = txtJury.Text
+                                    Case 30 'Bereavement
+                                        tpDataline = txtBereavement.Text
+                                    Case 70 'Salary
+                                        tpDataline = txtSalary.Text
+                                    Case 22 'Regular
+                                        tpDataline = TxtRegular.Text
+                                    Case 14, 15 ' comp time
+                                        tpDataline = txtCompTime.Text
+                                End Select
+                                ' A blank pay level box suppresses the line, so a pay kind can be left
+                                ' out of the export by clearing its box.
                                 If tpDataline.Trim <> "" Then
+                                    ' An alternate ID containing a comma is wrapped in double quotes
+                                    ' so it stays one CSV field. Only a comma triggers the quoting.
                                     If tpAlternateID.Contains(",") Then
+                                        ' The sixteen fields must stay in the same order as the header
+                                        ' written above, or the importing package will read values
+                                        ' into the wrong columns.
                                         Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
                                     Else
                                         Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
                                     End If
+
+                                    ' Each written line takes the next ticket number. The box keeps
+                                    ' the value after the export and is saved to the definitions file,
+                                    ' so the next run continues from there. NumericUpDown throws if
+                                    ' the value would pass its Maximum of 99000.
                                     nudTicket.Value += 1
                                     swFile.WriteLine(Line)
                                 End If
                             End With
-                        End If
+                        Else
+                            tpAlternateID = dtTransactions.Rows(CInt(index)).Item("AltID")
 
-                        ' now find it for OT1, OT2 and OT3
-                        If dtTransactions.Rows(CInt(index)).Item("OT1") > 0 Then
-                            With dtTransactions.Rows(CInt(index))
-                                CurrentDate = .Item("CalcAsTransDate")
-                                CurrentDate = Format(CurrentDate, "M/d/yyyy")
-                                tpAlternateID = .Item("AltID")
+                            ' The same minutes-to-H:MM conversion as above is repeated for each
+                            ' bucket. Each bucket uses its own pay level box.
+                            If dtTransactions.Rows(CInt(index)).Item("RegularTime") > 0 Then
+                                With dtTransactions.Rows(CInt(index))
+                                    CurrentDate = .Item("CalcAsTransDate")
+                                    CurrentDate = Format(CurrentDate, "M/d/yyyy")
+                                    tpAlternateID = .Item("AltID")
 
-                                tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT1") \ 60
-                                tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT1") - (tpWholeHours * 60)
-                                strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
-                                tpDataline = TxtOT1.Text
+                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("RegularTime") \ 60
+                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("RegularTime") - (tpWholeHours * 60)
+                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    tpDataline = TxtRegular.Text
 
-                                If tpDataline.Trim <> "" Then
-                                    If tpAlternateID.Contains(",") Then
-                                        Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
-                                    Else
-                                        Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                    If tpDataline.Trim <> "" Then
+                                        If tpAlternateID.Contains(",") Then
+                                            Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        Else
+                                            Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        End If
+                                        nudTicket.Value += 1
+                                        swFile.WriteLine(Line)
                                     End If
+                                End With
+                            End If
 
-                                    nudTicket.Value += 1
-                                    swFile.WriteLine(Line)
-                                End If
-                            End With
-                        End If
+                            ' now find it for OT1, OT2 and OT3
+                            If dtTransactions.Rows(CInt(index)).Item("OT1") > 0 Then
+                                With dtTransactions.Rows(CInt(index))
+                                    CurrentDate = .Item("CalcAsTransDate")
+                                    CurrentDate = Format(CurrentDate, "M/d/yyyy")
+                                    tpAlternateID = .Item("AltID")
 
-                        If dtTransactions.Rows(CInt(index)).Item("OT2") > 0 Then
-                            With dtTransactions.Rows(CInt(index))
-                                CurrentDate = .Item("CalcAsTransDate")
-                                CurrentDate = Format(CurrentDate, "M/d/yyyy")
-                                tpAlternateID = .Item("AltID")
+                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT1") \ 60
+                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT1") - (tpWholeHours * 60)
+                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    tpDataline = TxtOT1.Text
 
-                                tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT2") \ 60
-                                tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT2") - (tpWholeHours * 60)
-                                strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    If tpDataline.Trim <> "" Then
+                                        If tpAlternateID.Contains(",") Then
+                                            Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        Else
+                                            Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        End If
 
-                                tpDataline = TxtOT2.Text
-                                If tpDataline.Trim <> "" Then
-                                    If tpAlternateID.Contains(",") Then
-                                        Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
-                                    Else
-                                        Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        nudTicket.Value += 1
+                                        swFile.WriteLine(Line)
                                     End If
-                                    nudTicket.Value += 1
-                                    swFile.WriteLine(Line)
-                                End If
-                            End With
-                        End If
+                                End With
+                            End If
 
-                        If dtTransactions.Rows(CInt(index)).Item("OT3") > 0 Then
-                            With dtTransactions.Rows(CInt(index))
-                                CurrentDate = .Item("CalcAsTransDate")
-                                CurrentDate = Format(CurrentDate, "M/d/yyyy")
-                                tpAlternateID = .Item("AltID")
+                            If dtTransactions.Rows(CInt(index)).Item("OT2") > 0 Then
+                                With dtTransactions.Rows(CInt(index))
+                                    CurrentDate = .Item("CalcAsTransDate")
+                                    CurrentDate = Format(CurrentDate, "M/d/yyyy")
+                                    tpAlternateID = .Item("AltID")
 
-                                tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT3") \ 60
-                                tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT3") - (tpWholeHours * 60)
-                                strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
-                                tpDataline = txtOT3.Text
-                                If tpDataline.Trim <> "" Then
-                                    If tpAlternateID.Contains(",") Then
-                                        Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
-                                    Else
-                                        Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT2") \ 60
+                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT2") - (tpWholeHours * 60)
+                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+
+                                    tpDataline = TxtOT2.Text
+                                    If tpDataline.Trim <> "" Then
+                                        If tpAlternateID.Contains(",") Then
+                                            Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        Else
+                                            Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        End If
+                                        nudTicket.Value += 1
+                                        swFile.WriteLine(Line)
                                     End If
-                                    nudTicket.Value += 1
-                                    swFile.WriteLine(Line)
-                                End If
-                            End With
+                                End With
+                            End If
+
+                            If dtTransactions.Rows(CInt(index)).Item("OT3") > 0 Then
+                                With dtTransactions.Rows(CInt(index))
+                                    CurrentDate = .Item("CalcAsTransDate")
+                                    CurrentDate = Format(CurrentDate, "M/d/yyyy")
+                                    tpAlternateID = .Item("AltID")
+
+                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT3") \ 60
+                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT3") - (tpWholeHours * 60)
+                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    tpDataline = txtOT3.Text
+                                    If tpDataline.Trim <> "" Then
+                                        If tpAlternateID.Contains(",") Then
+                                            Line = "0" & tpDelim & Chr(34) & tpAlternateID & Chr(34) & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        Else
+                                            Line = "0" & tpDelim & tpAlternateID & tpDelim & CStr(nudTicket.Value) & tpDelim & CurrentDate & tpDelim & usedInSales & tpDelim & "Payroll" & tpDelim & tpTimeField & tpDelim & completedFor & tpDelim & tpDataline & tpDelim & usedInPayroll & tpDelim & "1" & tpDelim & strTime & tpDelim & "1" & tpDelim & "0" & tpDelim & "2" & tpDelim & "0"
+                                        End If
+                                        nudTicket.Value += 1
+                                        swFile.WriteLine(Line)
+                                    End If
+                                End With
+                            End If
                         End If
                     End If
-                End If
-            Next
-            swFile.Close()
+                Next
+            Finally
+                swFile.Close()
+            End Try
             MsgBox("The export was created successfully!", MsgBoxStyle.Information, "Successful Export")
         Else
             MsgBox("You must enter a name for the file to continue.", MsgBoxStyle.Information, "Export Error")
@@ -418,7 +424,9 @@ Public Class Exp_Peachtree
             swOutputFile.WriteLine(txtJury.Text)
             swOutputFile.Close()
 
-        Catch
+        Catch ex As Exception
+            MsgBox("Error saving the export definitions." & ControlChars.CrLf & ControlChars.CrLf &
+                   ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub

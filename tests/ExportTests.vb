@@ -131,7 +131,7 @@ Public Class ExportTests
     End Sub
 
     <Fact>
-    Public Sub APayPeriodWithoutDatabaseWritesNothingAndSaysNothing()
+    Public Sub APayPeriodWithoutDatabaseWritesNothingAndSaysSo()
         Dim data As New TestData
         data.Extract("Acme Ltd", "2024-03-04", Period, Adams, Transaction(1, 1, "2024-03-04", 8, 60))
         Directory.CreateDirectory(Path.Combine(data.Root, "Acme Ltd", "2024-03-18"))
@@ -139,7 +139,7 @@ Public Class ExportTests
         Using form As New Exp_Peachtree
             form.Show()
             form.cboxPayPeriods.Text = "2024-03-18"
-            Assert.Empty(Messages.Answer(AddressOf form.BtnExport.PerformClick))
+            Assert.Equal({"Error reading the pay period." & vbCrLf & vbCrLf & "Check the company and pay period and try again."}, Messages.Answer(AddressOf form.BtnExport.PerformClick))
             Assert.False(Directory.Exists(form.TxtFileLocation.Text))
         End Using
     End Sub
