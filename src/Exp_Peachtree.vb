@@ -440,7 +440,7 @@ Public Class Exp_Peachtree
 
     End Function
 
-    Private Sub Exp_ComputerEase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Exp_Peachtree_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = GetProgramTitle()
         If tpGetDataPath() Then
             ' These defaults apply only until GetPeachtreeDefinitions runs. Saved values then
