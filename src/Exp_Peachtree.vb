@@ -111,27 +111,27 @@ Public Class Exp_Peachtree
 
             Try
                 '//Write the header Values as the first line of the export file
-                Dim index As Object = 0
+                Dim index As Integer = 0
                 tpHeader = "Employee/Vendor,User ID,Ticket Number,Ticket Date,Used in Sales/Invoicing,Activity Item,Customer/Job/Admin,Complete for Id,Pay Level,Used In Payroll,Manual Timed Option,Duration,Billing Type,Billing Rate,Billing Status,Billing Amount"
                 swFile.WriteLine(tpHeader)
 
                 For index = 0 To dtTransactions.Rows.Count - 1
                     ' TimeAmount holds minutes, so dividing by 60 gives decimal hours, and only its
                     ' sign is used further down. For example, 135 minutes gives 2.25.
-                    Dim tpHours As Double = dtTransactions.Rows(CInt(index)).Item("TimeAmount") / 60 'returns the hours elapsed.
+                    Dim tpHours As Double = dtTransactions.Rows(index).Item("TimeAmount") / 60 'returns the hours elapsed.
                     ' Integer division drops the remainder, so 135 minutes gives 2 whole hours.
-                    Dim tpWholeHours As Integer = dtTransactions.Rows(CInt(index)).Item("TimeAmount") \ 60 'Returns the number of hours elapsed less the remainder.
+                    Dim tpWholeHours As Integer = dtTransactions.Rows(index).Item("TimeAmount") \ 60 'Returns the number of hours elapsed less the remainder.
                     Dim tpMinutes As Integer
                     Dim tpTimeField As String
-                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("TimeAmount") - (tpWholeHours * 60)
+                    tpMinutes = dtTransactions.Rows(index).Item("TimeAmount") - (tpWholeHours * 60)
                     ' The Duration field is H:MM with the minutes padded to two digits. For example,
                     ' 135 gives "2:15" and 5 gives "0:05".
                     strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
 
-                    If IsDBNull(dtTransactions.Rows(CInt(index)).Item("AltID")) Then
+                    If IsDBNull(dtTransactions.Rows(index).Item("AltID")) Then
                         tpAlternateID = ""
                     Else
-                        tpAlternateID = dtTransactions.Rows(CInt(index)).Item("AltID")
+                        tpAlternateID = dtTransactions.Rows(index).Item("AltID")
                     End If
 
                     ' A missing alternate ID stops the whole export at that employee. Lines already
@@ -139,7 +139,7 @@ Public Class Exp_Peachtree
                     If tpAlternateID.Trim = "" Then
                         Dim resMsg As Integer
                         resMsg = MsgBox("Employee: " & vbCrLf & vbCrLf &
-                                        dtTransactions.Rows(CInt(index)).Item("NameDisplay") & vbCrLf & vbCrLf &
+                                        dtTransactions.Rows(index).Item("NameDisplay") & vbCrLf & vbCrLf &
                                         "Does not have an Alternative ID set in the employees profile.", MsgBoxStyle.Exclamation)
                         swFile.Close()
                         Exit Sub
@@ -162,13 +162,13 @@ Public Class Exp_Peachtree
                         ' TransType. All other rows are split into separate lines for RegularTime,
                         ' OT1, OT2 and OT3, and each bucket above zero gets its own line.
                         If tpHours > 0 Then
-                            With dtTransactions.Rows(CInt(index))
+                            With dtTransactions.Rows(index)
                                 CurrentDate = .Item("CalcAsTransDate")
                                 ' Dates are written with no leading zeros on the month or day.
                                 CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                 tpAlternateID = .Item("AltID")
                                 tpDataline = ""
-                                PayLevel = dtTransactions.Rows(CInt(index)).Item("TransType")
+                                PayLevel = dtTransactions.Rows(index).Item("TransType")
                                 ' A TransType not listed here leaves tpDataline empty, so that row
                                 ' writes no line and uses no ticket number.
                                 Select Case PayLevel
@@ -214,18 +214,18 @@ Public Class Exp_Peachtree
                                 End If
                             End With
                         Else
-                            tpAlternateID = dtTransactions.Rows(CInt(index)).Item("AltID")
+                            tpAlternateID = dtTransactions.Rows(index).Item("AltID")
 
                             ' The same minutes-to-H:MM conversion as above is repeated for each
                             ' bucket. Each bucket uses its own pay level box.
-                            If dtTransactions.Rows(CInt(index)).Item("RegularTime") > 0 Then
-                                With dtTransactions.Rows(CInt(index))
+                            If dtTransactions.Rows(index).Item("RegularTime") > 0 Then
+                                With dtTransactions.Rows(index)
                                     CurrentDate = .Item("CalcAsTransDate")
                                     CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                     tpAlternateID = .Item("AltID")
 
-                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("RegularTime") \ 60
-                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("RegularTime") - (tpWholeHours * 60)
+                                    tpWholeHours = dtTransactions.Rows(index).Item("RegularTime") \ 60
+                                    tpMinutes = dtTransactions.Rows(index).Item("RegularTime") - (tpWholeHours * 60)
                                     strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
                                     tpDataline = TxtRegular.Text
 
@@ -242,14 +242,14 @@ Public Class Exp_Peachtree
                             End If
 
                             ' now find it for OT1, OT2 and OT3
-                            If dtTransactions.Rows(CInt(index)).Item("OT1") > 0 Then
-                                With dtTransactions.Rows(CInt(index))
+                            If dtTransactions.Rows(index).Item("OT1") > 0 Then
+                                With dtTransactions.Rows(index)
                                     CurrentDate = .Item("CalcAsTransDate")
                                     CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                     tpAlternateID = .Item("AltID")
 
-                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT1") \ 60
-                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT1") - (tpWholeHours * 60)
+                                    tpWholeHours = dtTransactions.Rows(index).Item("OT1") \ 60
+                                    tpMinutes = dtTransactions.Rows(index).Item("OT1") - (tpWholeHours * 60)
                                     strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
                                     tpDataline = TxtOT1.Text
 
@@ -266,14 +266,14 @@ Public Class Exp_Peachtree
                                 End With
                             End If
 
-                            If dtTransactions.Rows(CInt(index)).Item("OT2") > 0 Then
-                                With dtTransactions.Rows(CInt(index))
+                            If dtTransactions.Rows(index).Item("OT2") > 0 Then
+                                With dtTransactions.Rows(index)
                                     CurrentDate = .Item("CalcAsTransDate")
                                     CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                     tpAlternateID = .Item("AltID")
 
-                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT2") \ 60
-                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT2") - (tpWholeHours * 60)
+                                    tpWholeHours = dtTransactions.Rows(index).Item("OT2") \ 60
+                                    tpMinutes = dtTransactions.Rows(index).Item("OT2") - (tpWholeHours * 60)
                                     strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
 
                                     tpDataline = TxtOT2.Text
@@ -289,14 +289,14 @@ Public Class Exp_Peachtree
                                 End With
                             End If
 
-                            If dtTransactions.Rows(CInt(index)).Item("OT3") > 0 Then
-                                With dtTransactions.Rows(CInt(index))
+                            If dtTransactions.Rows(index).Item("OT3") > 0 Then
+                                With dtTransactions.Rows(index)
                                     CurrentDate = .Item("CalcAsTransDate")
                                     CurrentDate = Format(CurrentDate, "M/d/yyyy")
                                     tpAlternateID = .Item("AltID")
 
-                                    tpWholeHours = dtTransactions.Rows(CInt(index)).Item("OT3") \ 60
-                                    tpMinutes = dtTransactions.Rows(CInt(index)).Item("OT3") - (tpWholeHours * 60)
+                                    tpWholeHours = dtTransactions.Rows(index).Item("OT3") \ 60
+                                    tpMinutes = dtTransactions.Rows(index).Item("OT3") - (tpWholeHours * 60)
                                     strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
                                     tpDataline = txtOT3.Text
                                     If tpDataline.Trim <> "" Then
