@@ -126,7 +126,7 @@ Public Class Exp_Peachtree
                     tpMinutes = dtTransactions.Rows(index).Item("TimeAmount") - (tpWholeHours * 60)
                     ' The Duration field is H:MM with the minutes padded to two digits. For example,
                     ' 135 gives "2:15" and 5 gives "0:05".
-                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                    strTime = tpWholeHours.ToString + ":" + tpMinutes.ToString.PadLeft(2, "0")
 
                     If IsDBNull(dtTransactions.Rows(index).Item("AltID")) Then
                         tpAlternateID = ""
@@ -226,7 +226,7 @@ Public Class Exp_Peachtree
 
                                     tpWholeHours = dtTransactions.Rows(index).Item("RegularTime") \ 60
                                     tpMinutes = dtTransactions.Rows(index).Item("RegularTime") - (tpWholeHours * 60)
-                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    strTime = tpWholeHours.ToString + ":" + tpMinutes.ToString.PadLeft(2, "0")
                                     tpDataline = TxtRegular.Text
 
                                     If tpDataline.Trim <> "" Then
@@ -250,7 +250,7 @@ Public Class Exp_Peachtree
 
                                     tpWholeHours = dtTransactions.Rows(index).Item("OT1") \ 60
                                     tpMinutes = dtTransactions.Rows(index).Item("OT1") - (tpWholeHours * 60)
-                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    strTime = tpWholeHours.ToString + ":" + tpMinutes.ToString.PadLeft(2, "0")
                                     tpDataline = TxtOT1.Text
 
                                     If tpDataline.Trim <> "" Then
@@ -274,7 +274,7 @@ Public Class Exp_Peachtree
 
                                     tpWholeHours = dtTransactions.Rows(index).Item("OT2") \ 60
                                     tpMinutes = dtTransactions.Rows(index).Item("OT2") - (tpWholeHours * 60)
-                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    strTime = tpWholeHours.ToString + ":" + tpMinutes.ToString.PadLeft(2, "0")
 
                                     tpDataline = TxtOT2.Text
                                     If tpDataline.Trim <> "" Then
@@ -297,7 +297,7 @@ Public Class Exp_Peachtree
 
                                     tpWholeHours = dtTransactions.Rows(index).Item("OT3") \ 60
                                     tpMinutes = dtTransactions.Rows(index).Item("OT3") - (tpWholeHours * 60)
-                                    strTime = tpWholeHours.ToString + ":" + CStr(tpMinutes.ToString.PadLeft(2, "0"))
+                                    strTime = tpWholeHours.ToString + ":" + tpMinutes.ToString.PadLeft(2, "0")
                                     tpDataline = txtOT3.Text
                                     If tpDataline.Trim <> "" Then
                                         If tpAlternateID.Contains(",") Then
