@@ -137,10 +137,9 @@ Public Class Exp_Peachtree
                     ' A missing alternate ID stops the whole export at that employee. Lines already
                     ' written stay in the closed file, and the success message is not shown.
                     If tpAlternateID.Trim = "" Then
-                        Dim resMsg As Integer
-                        resMsg = MsgBox("Employee: " & vbCrLf & vbCrLf &
-                                        dtTransactions.Rows(index).Item("NameDisplay") & vbCrLf & vbCrLf &
-                                        "Does not have an Alternative ID set in the employees profile.", MsgBoxStyle.Exclamation)
+                        MsgBox("Employee: " & vbCrLf & vbCrLf &
+                               dtTransactions.Rows(index).Item("NameDisplay") & vbCrLf & vbCrLf &
+                               "Does not have an Alternative ID set in the employees profile.", MsgBoxStyle.Exclamation)
                         swFile.Close()
                         Exit Sub
                     Else
