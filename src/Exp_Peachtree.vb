@@ -67,7 +67,6 @@ Public Class Exp_Peachtree
 
     Private Sub NavigateRecords()
         Dim Line As String
-        Dim tpTrans As New dsExtractDataTableAdapters.tblTransactionsTableAdapter
         Dim dtTransactions As DataTable
         Dim CurrentDate
         Dim FullPath
@@ -83,7 +82,6 @@ Public Class Exp_Peachtree
         Dim completedFor As String
 
         '//Establish a connection with the appropriate database.
-        tpTrans.Connection.ConnectionString = My.Settings("TPDataConnectionString")
         taTrans.Connection.ConnectionString = My.Settings("TPDataConnectionString")
         ' This uses the connection string that tpGetPeriodDates just pointed at the selected pay
         ' period's database, so that call must run first.
