@@ -321,10 +321,7 @@ Public Class Exp_Peachtree
 
     Sub GetPeachtreeDefinitions()
         'This subroutine will retrieve and set the definitions for each machine code to write the 
-        Dim InpFile As StreamReader
         Dim InpLine() As String
-        Dim TempInpLine() As String
-        Dim splitKey As String
 
 
         '//Does the directory exist?
@@ -341,8 +338,6 @@ Public Class Exp_Peachtree
                 ' The file is written with WriteLine, so every line after the first keeps a
                 ' leading line feed after splitting on CR. Trim removes it.
                 InpLine = s.Split(vbCr)
-                splitKey = Chr(34) & ","
-                TempInpLine = InpLine(0).Split(splitKey)
 
                 ' The indexes follow the write order in SetPeachtreeDefinitions: 0 is the version
                 ' line and 1 is the row of asterisks. The two methods must change together.
